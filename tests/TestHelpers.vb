@@ -1,0 +1,90 @@
+Imports System.Reflection
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Writes test ROMs and plays the user's part in the form's dialogs and message boxes.
+''' </summary>
+Module modTestHelpers
+  ''' <summary>
+  ''' Writes a 2 MiB .gbc file with title at 134 and each record at its offset, and returns its path.
+  ''' </summary>
+  Function WriteROM(title As String, records As Dictionary(Of Integer, Byte())) As String
+    Dim rom(&H1FFFFF) As Byte
+    Text.Encoding.ASCII.GetBytes(title).CopyTo(rom, &H134)
+    For Each r In records
+      r.Value.CopyTo(rom, r.Key)
+    Next
+    Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".gbc")
+    IO.File.WriteAllBytes(path, rom)
+    Return path
+  End Function
+  ''' <summary>
+  ''' Records at frmEvo's Gold and Silver offsets: Gloom, Poliwhirl, Slowpoke, Eevee, Tyrogue,
+  ''' Golbat and Kadabra as in the games, and a level 16 evolution into the next species for the
+  ''' rest. changes replaces the records of the species at those list indices.
+  ''' </summary>
+  Function GoldRecords(frm As Form, Optional changes As Dictionary(Of Integer, Byte()) = Nothing) As Dictionary(Of Integer, Byte())
+    Dim gsOffsets As Integer() = frm.GetType().GetField("gsOffsets", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+    Dim species As New Dictionary(Of Integer, Byte()) From {
+      {41, {4, 1, &HA9}}, {43, {2, &H22, &H2D, 2, &HA9, &HB6}}, {60, {2, &H18, &H3E, 3, &H52, &HBA}},
+      {63, {3, &HFF, &H41}}, {78, {1, &H25, &H50, 3, &H52, &HC7}},
+      {132, {2, &H18, &H86, 2, &H17, &H87, 2, &H16, &H88, 4, 2, &HC4, 4, 3, &HC5}},
+      {235, {5, &H14, 2, &H6A, 5, &H14, 1, &H6B, 5, &H14, 3, &HED}}}
+    If changes IsNot Nothing Then
+      For Each c In changes
+        species(c.Key) = c.Value
+      Next
+    End If
+    Dim records As New Dictionary(Of Integer, Byte())
+    For i As Integer = 0 To gsOffsets.Length - 1
+      If gsOffsets(i) > 0 Then records(gsOffsets(i)) = If(species.ContainsKey(i), species(i), New Byte() {1, 16, CByte(i + 2)})
+    Next
+    Return records
+  End Function
+  ''' <summary>
+  ''' Runs action on the UI thread and answers what it shows: a file dialog gets fileName and its
+  ''' Open or Save button, and each message box is noted as "caption: text" and closed.
+  ''' </summary>
+  Function Answer(action As Action, Optional fileName As String = Nothing) As List(Of String)
+    Dim shown As New List(Of String)
+    Dim tmr As New Timer With {.Interval = 50}
+    AddHandler tmr.Tick, Sub()
+                           For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal).ToArray()
+                             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                             If text IsNot Nothing Then
+                               shown.Add(f.Text & ": " & text.GetValue(f))
+                               f.Close()
+                             Else
+                               f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Items.Contains("GBC files")).Text = fileName
+                               f.Controls.OfType(Of Button)().First(Function(b) b.Text.Equals("Open") OrElse b.Text.Equals("Save")).PerformClick()
+                             End If
+                           Next
+                         End Sub
+    tmr.Start()
+    Try
+      action()
+      Application.DoEvents()
+    Finally
+      tmr.Dispose()
+    End Try
+    Return shown
+  End Function
+  ''' <summary>
+  ''' Gives control the focus and raises the form's key events for keys, as its KeyPreview does.
+  ''' </summary>
+  Sub Press(control As Control, ParamArray keyData As Keys())
+    control.Focus()
+    Dim onKey = Function(name As String) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+    For Each k In keyData
+      onKey("OnKeyDown").Invoke(control.FindForm(), {New KeyEventArgs(k)})
+      If k >= Keys.A AndAlso k <= Keys.Z Then onKey("OnKeyPress").Invoke(control.FindForm(), {New KeyPressEventArgs(Char.ToLower(ChrW(k)))})
+    Next
+  End Sub
+  Function Find(Of T As Control)(frm As Form, name As String) As T
+    Return frm.Controls.Find(name, True)(0)
+  End Function
+  Function MenuItem(frm As Form, text As String) As ToolStripMenuItem
+    Return frm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)()).
+      First(Function(m) m.Text.Replace("&", "").StartsWith(text))
+  End Function
+End Module
