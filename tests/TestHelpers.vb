@@ -1,29 +1,43 @@
 Imports System.Reflection
+Imports GSC_Evolution_Editor
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Writes test ROMs and plays the user's part in the form's dialogs and message boxes.
+''' Shows a new frmEvo for each test, writes its ROM files into a folder of its own, and plays the
+''' user's part in the form's dialogs, message boxes and keys.
 ''' </summary>
-Module modTestHelpers
+Public MustInherit Class EditorTest
+  Implements IDisposable
+  Protected frm As New frmEvo()
+  Protected folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+
+  Sub New()
+    frm.Show()
+    Application.DoEvents()
+  End Sub
+  Sub Dispose() Implements IDisposable.Dispose
+    frm.Dispose()
+    IO.Directory.Delete(folder, True)
+  End Sub
   ''' <summary>
   ''' Writes a 2 MiB .gbc file with title at 134 and each record at its offset, and returns its path.
   ''' </summary>
-  Function WriteROM(title As String, records As Dictionary(Of Integer, Byte())) As String
+  Protected Function WriteROM(title As String, records As Dictionary(Of Integer, Byte())) As String
     Dim rom(&H1FFFFF) As Byte
     Text.Encoding.ASCII.GetBytes(title).CopyTo(rom, &H134)
     For Each r In records
       r.Value.CopyTo(rom, r.Key)
     Next
-    Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".gbc")
+    Dim path As String = IO.Path.Combine(folder, title & ".gbc")
     IO.File.WriteAllBytes(path, rom)
     Return path
   End Function
   ''' <summary>
-  ''' Records at frmEvo's Gold and Silver offsets: Gloom, Poliwhirl, Slowpoke, Eevee, Tyrogue,
-  ''' Golbat and Kadabra as in the games, and a level 16 evolution into the next species for the
-  ''' rest. changes replaces the records of the species at those list indices.
+  ''' Records at frmEvo's Gold and Silver offsets: Golbat, Gloom, Poliwhirl, Kadabra, Slowpoke, Eevee
+  ''' and Tyrogue as in the games, and a level 16 evolution into the next species for the rest.
+  ''' changes replaces the records of the species at those list indices.
   ''' </summary>
-  Function GoldRecords(frm As Form, Optional changes As Dictionary(Of Integer, Byte()) = Nothing) As Dictionary(Of Integer, Byte())
+  Protected Function GoldRecords(Optional changes As Dictionary(Of Integer, Byte()) = Nothing) As Dictionary(Of Integer, Byte())
     Dim gsOffsets As Integer() = frm.GetType().GetField("gsOffsets", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
     Dim species As New Dictionary(Of Integer, Byte()) From {
       {41, {4, 1, &HA9}}, {43, {2, &H22, &H2D, 2, &HA9, &HB6}}, {60, {2, &H18, &H3E, 3, &H52, &HBA}},
@@ -42,10 +56,25 @@ Module modTestHelpers
     Return records
   End Function
   ''' <summary>
-  ''' Runs action on the UI thread and answers what it shows: a file dialog gets fileName and its
-  ''' Open or Save button, and each message box is noted as "caption: text" and closed.
+  ''' Records at Crystal's shifted offsets for Bulbasaur, Eevee and Tyrogue.
   ''' </summary>
-  Function Answer(action As Action, Optional fileName As String = Nothing) As List(Of String)
+  Protected Function CrystalRecords() As Dictionary(Of Integer, Byte())
+    Return New Dictionary(Of Integer, Byte()) From {
+      {&H429B3 - 524, {1, 16, 2}}, {&H434C0 - 520, {2, &H18, &H86, 2, &H17, &H87, 2, &H16, &H88, 4, 2, &HC4, 4, 3, &HC5}},
+      {&H43CF7 - 508, {5, &H14, 2, &H6A, 5, &H14, 1, &H6B, 5, &H14, 3, &HED}}}
+  End Function
+  ''' <summary>
+  ''' Drops fileName on the window, as from a file manager.
+  ''' </summary>
+  Protected Sub Drop(fileName As String)
+    Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {fileName}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+    GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {e})
+  End Sub
+  ''' <summary>
+  ''' Runs action and answers what it shows: a file dialog gets fileName and its Open or Save
+  ''' button, and each message box is noted as "caption: text" and closed.
+  ''' </summary>
+  Protected Function Answer(action As Action, Optional fileName As String = Nothing) As List(Of String)
     Dim shown As New List(Of String)
     Dim tmr As New Timer With {.Interval = 50}
     AddHandler tmr.Tick, Sub()
@@ -72,19 +101,19 @@ Module modTestHelpers
   ''' <summary>
   ''' Gives control the focus and raises the form's key events for keys, as its KeyPreview does.
   ''' </summary>
-  Sub Press(control As Control, ParamArray keyData As Keys())
+  Protected Sub Press(control As Control, ParamArray keyData As Keys())
     control.Focus()
     Dim onKey = Function(name As String) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance)
     For Each k In keyData
-      onKey("OnKeyDown").Invoke(control.FindForm(), {New KeyEventArgs(k)})
-      If k >= Keys.A AndAlso k <= Keys.Z Then onKey("OnKeyPress").Invoke(control.FindForm(), {New KeyPressEventArgs(Char.ToLower(ChrW(k)))})
+      onKey("OnKeyDown").Invoke(frm, {New KeyEventArgs(k)})
+      If k >= Keys.A AndAlso k <= Keys.Z Then onKey("OnKeyPress").Invoke(frm, {New KeyPressEventArgs(Char.ToLower(ChrW(k)))})
     Next
   End Sub
-  Function Find(Of T As Control)(frm As Form, name As String) As T
+  Protected Function Find(Of T As Control)(name As String) As T
     Return frm.Controls.Find(name, True)(0)
   End Function
-  Function MenuItem(frm As Form, text As String) As ToolStripMenuItem
+  Protected Function MenuItem(text As String) As ToolStripMenuItem
     Return frm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().SelectMany(Function(m) m.DropDownItems.OfType(Of ToolStripMenuItem)()).
       First(Function(m) m.Text.Replace("&", "").StartsWith(text))
   End Function
-End Module
+End Class
