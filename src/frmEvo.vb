@@ -77,8 +77,8 @@ Public Class frmEvo
     If sE.Equals(String.Empty) Then
       sE = "No Pokémon evolves into " & lstPk.SelectedItem.ToString() & "!"
     Else
-      ' Removes the trailing Environment.NewLine, which is 2 characters on Windows.
-      sE = sE.Substring(0, sE.Length - (2))
+      ' Removes the trailing Environment.NewLine, which is 2 characters on Windows and 1 elsewhere.
+      sE = sE.Substring(0, sE.Length - Environment.NewLine.Length)
     End If
     ShowMessage(sE, "Pokémon evolution", MessageBoxIcon.Information, lstPk)
   End Sub
@@ -261,7 +261,7 @@ Public Class frmEvo
     ' saving.
     GetROMContents(ofd1)
     Dim s As String() = Nothing, pkIndex As Integer = -1,
-        evoIndex As Integer = -1, index As Integer = lstEvo.Items.IndexOf(cboPk.SelectedItem)
+        evoIndex As Integer = -1, index As Integer = lstEvo.Items.IndexOf(cboPk.Text)
     GetByteIndices(s, pkIndex, evoIndex)
     If cboPk.SelectedIndex < 0 Then
       ShowMessage("Please select a valid Pokémon from the list!", "Error", MessageBoxIcon.Exclamation, cboPk) : Exit Sub
@@ -277,9 +277,9 @@ Public Class frmEvo
         s(pkIndex - 1) = (cboItem.FindStringExact(cboStone.SelectedItem.ToString()) + 1).ToString("X2")
       Case 2
         If cboItem.SelectedIndex < 0 OrElse cboItem.SelectedItem.ToString.Equals("N/A") Then
-          ShowMessage("Please select a valid item!", "Error", MessageBoxIcon.Exclamation, cboItem)
+          ShowMessage("Please select a valid item!", "Error", MessageBoxIcon.Exclamation, cboItem) : Exit Sub
         ElseIf cboItem.Text.IndexOf("TM") >= 0 AndAlso cboItem.Text.IndexOf("b") >= 0 Then
-          ShowMessage("Please select a valid item!", "Error", MessageBoxIcon.Exclamation, cboItem)
+          ShowMessage("Please select a valid item!", "Error", MessageBoxIcon.Exclamation, cboItem) : Exit Sub
         Else
           s(pkIndex - 1) = If(rbNoItem.Checked, "FF", (cboItem.SelectedIndex + 1).ToString("X2"))
         End If
@@ -362,7 +362,7 @@ Public Class frmEvo
     Try
       Dim fInfo As New IO.FileInfo(fileName)
       ' WriteAllBytes cannot overwrite a read-only file.
-      If fInfo.IsReadOnly = True Then IO.File.SetAttributes(fileName, IO.FileAttributes.Normal)
+      If fInfo.Exists AndAlso fInfo.IsReadOnly = True Then IO.File.SetAttributes(fileName, IO.FileAttributes.Normal)
       IO.File.WriteAllBytes(fileName, btA)
       ShowMessage(lstPk.SelectedItem.ToString() & "'s evolution edited!", "Save successful", MessageBoxIcon.Information, Nothing)
     Catch ex As Exception
