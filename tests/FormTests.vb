@@ -28,10 +28,11 @@ Public Class FormTests
   End Sub
   <Fact>
   Sub DroppedCrystalROMReadsShiftedRecords()
+    Drop(WriteROM("POKEMON_GLD", GoldRecords()))
     Drop(WriteROM("PM_CRYSTAL", CrystalRecords()))
     Assert.Equal("Game Name: PM_CRYSTAL", Find(Of Label)("lblName").Text)
     Dim lstPk As ListBox = Find(Of ListBox)("lstPk"), lstEvo As ListBox = Find(Of ListBox)("lstEvo")
-    Assert.Equal({"Ivysaur"}, lstEvo.Items.Cast(Of String)())
+    Assert.Equal(18D, Find(Of NumericUpDown)("nudLvl").Value)
     lstPk.SelectedItem = "Eevee"
     Assert.Equal({"Vaporeon", "Jolteon", "Flareon", "Espeon", "Umbreon"}, lstEvo.Items.Cast(Of String)())
     lstPk.SelectedItem = "Tyrogue"

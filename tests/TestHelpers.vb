@@ -56,11 +56,11 @@ Public MustInherit Class EditorTest
     Return records
   End Function
   ''' <summary>
-  ''' Records at Crystal's shifted offsets for Bulbasaur, Eevee and Tyrogue.
+  ''' Records at Crystal's shifted offsets for Bulbasaur (at level 18), Eevee and Tyrogue.
   ''' </summary>
   Protected Function CrystalRecords() As Dictionary(Of Integer, Byte())
     Return New Dictionary(Of Integer, Byte()) From {
-      {&H429B3 - 524, {1, 16, 2}}, {&H434C0 - 520, {2, &H18, &H86, 2, &H17, &H87, 2, &H16, &H88, 4, 2, &HC4, 4, 3, &HC5}},
+      {&H429B3 - 524, {1, 18, 2}}, {&H434C0 - 520, {2, &H18, &H86, 2, &H17, &H87, 2, &H16, &H88, 4, 2, &HC4, 4, 3, &HC5}},
       {&H43CF7 - 508, {5, &H14, 2, &H6A, 5, &H14, 1, &H6B, 5, &H14, 3, &HED}}}
   End Function
   ''' <summary>
