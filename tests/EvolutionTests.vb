@@ -109,7 +109,7 @@ Public Class EvolutionTests
   <Fact>
   Sub DoubleClickListsWhatEvolvesIntoSpecies()
     Dim lstPk As ListBox = Find(Of ListBox)("lstPk")
-    Dim doubleClick As Action = Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lstPk, {EventArgs.Empty})
+    Dim doubleClick As Action = Sub() Raise(lstPk, "OnDoubleClick", EventArgs.Empty)
     lstPk.SelectedItem = "Ivysaur"
     Assert.Equal({"Pokémon evolution: Bulbasaur"}, Answer(doubleClick))
     lstPk.SelectedItem = "Bulbasaur"

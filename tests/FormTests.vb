@@ -1,5 +1,3 @@
-Imports GSC_Evolution_Editor
-
 ''' <summary>
 ''' The window, opening a ROM, the menus and the keyboard helpers, through the real frmEvo.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports GSC_Evolution_Editor
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -68,7 +66,13 @@ Public MustInherit Class EditorTest
   ''' </summary>
   Protected Sub Drop(fileName As String)
     Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {fileName}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-    GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {e})
+    Raise(frm, "OnDragDrop", e)
+  End Sub
+  ''' <summary>
+  ''' Raises the control's event through its protected On method, as the control does for the user.
+  ''' </summary>
+  Protected Sub Raise(control As Control, onMethod As String, e As EventArgs)
+    GetType(Control).GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
   End Sub
   ''' <summary>
   ''' Runs action and answers what it shows: a file dialog gets fileName and its Open or Save
@@ -103,10 +107,9 @@ Public MustInherit Class EditorTest
   ''' </summary>
   Protected Sub Press(control As Control, ParamArray keyData As Keys())
     control.Focus()
-    Dim onKey = Function(name As String) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance)
     For Each k In keyData
-      onKey("OnKeyDown").Invoke(frm, {New KeyEventArgs(k)})
-      If k >= Keys.A AndAlso k <= Keys.Z Then onKey("OnKeyPress").Invoke(frm, {New KeyPressEventArgs(Char.ToLower(ChrW(k)))})
+      Raise(frm, "OnKeyDown", New KeyEventArgs(k))
+      If k >= Keys.A AndAlso k <= Keys.Z Then Raise(frm, "OnKeyPress", New KeyPressEventArgs(Char.ToLower(ChrW(k))))
     Next
   End Sub
   Protected Function Find(Of T As Control)(name As String) As T
