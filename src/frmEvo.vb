@@ -376,7 +376,14 @@ Public Class frmEvo
   End Sub
   Private Sub ShowNote(fileName As String)
     Try
-      Diagnostics.Process.Start(System.IO.Path.Combine(Application.StartupPath, fileName & ".txt"))
+      Dim note As String = System.IO.Path.Combine(Application.StartupPath, fileName & ".txt")
+      ' Mono finds xdg-open for a document but does not run it, so Unix starts xdg-open itself. A
+      ' missing note goes to Process.Start, which throws for it.
+      If Environment.OSVersion.Platform.Equals(PlatformID.Unix) AndAlso IO.File.Exists(note) Then
+        Diagnostics.Process.Start("xdg-open", """" & note & """")
+      Else
+        Diagnostics.Process.Start(note)
+      End If
     Catch ex As Exception
       ShowMessage("Either you have already deleted the notes or it is moved to another location.",
                   "Error", MessageBoxIcon.Exclamation, Nothing)

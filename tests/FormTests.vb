@@ -57,6 +57,30 @@ Public Class FormTests
     Assert.Equal({"About: GSC Evolution Editor" & Environment.NewLine & "Version 1.0.0.0"}, shown)
   End Sub
   <Fact>
+  Sub NotesOpenThroughXdgOpen()
+    ' A stand-in for the desktop's xdg-open, first on PATH, notes the path it is given.
+    Dim path As String = Environment.GetEnvironmentVariable("PATH"), opened As String = IO.Path.Combine(folder, "opened")
+    Dim readMe As String = IO.Path.Combine(Application.StartupPath, "Read me.txt")
+    IO.File.WriteAllText(IO.Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "printf %s ""$1"" > """ & opened & ".part"" && mv """ & opened & ".part"" """ & opened & """" & vbLf)
+    Diagnostics.Process.Start("chmod", "+x """ & IO.Path.Combine(folder, "xdg-open") & """").WaitForExit()
+    Environment.SetEnvironmentVariable("PATH", folder & ":" & path)
+    IO.File.WriteAllText(readMe, "notes")
+    Try
+      Assert.Empty(Answer(AddressOf MenuItem("Read me").PerformClick))
+      Dim waited As Integer = 0
+      While Not IO.File.Exists(opened) AndAlso waited < 100
+        Threading.Thread.Sleep(50)
+        waited += 1
+      End While
+      Assert.Equal(readMe, IO.File.ReadAllText(opened))
+      Assert.Equal({"Error: Either you have already deleted the notes or it is moved to another location."},
+                   Answer(AddressOf MenuItem("Developer notes").PerformClick))
+    Finally
+      Environment.SetEnvironmentVariable("PATH", path)
+      IO.File.Delete(readMe)
+    End Try
+  End Sub
+  <Fact>
   Sub LocationIsRemembered()
     frm.Location = New Drawing.Point(123, 45)
     frm.Close()
