@@ -312,6 +312,8 @@ Public Class frmEvo
         Dim b1 As Integer = str.IndexOf("04 02") 'b1 stands for byte 1
         Dim b2 As Integer = str.IndexOf("04 03") 'b2 stands for byte 2
         Dim br As Integer = str.IndexOf("04 01") 'br stands for both lines
+        ' The edited record starts at evoIndex * 3 in str and is skipped.
+        If br.Equals(evoIndex * 3) Then br = str.IndexOf("04 01", br + 1)
         ' A happiness record set to Any (01) cannot coexist with one set to day (02) or night
         ' (03).
         If b1 >= 0 OrElse b2 >= 0 Then

@@ -85,6 +85,17 @@ Public Class EvolutionTests
     Assert.Equal({"Venusaur"}, Find(Of ListBox)("lstEvo").Items.Cast(Of String)())
   End Sub
   <Fact>
+  Sub SaveHappinessAnyOnBranchedSpecies()
+    Dim before As Byte() = IO.File.ReadAllBytes(rom)
+    Shown("Gloom", 0)
+    Find(Of ComboBox)("cboEvoType").SelectedIndex = 3
+    Find(Of ComboBox)("cboHappy").SelectedIndex = 0
+    Assert.Equal({"Save successful: Gloom's evolution edited!"}, Answer(AddressOf Find(Of Button)("btnSave").PerformClick))
+    before(&H42D20) = 4
+    before(&H42D21) = 1
+    Assert.Equal(before, IO.File.ReadAllBytes(rom))
+  End Sub
+  <Fact>
   Sub SaveWritesShiftedCrystalRecord()
     rom = WriteROM("PM_CRYSTAL", CrystalRecords())
     Drop(rom)
