@@ -53,7 +53,6 @@ Public Class frmEvo
   Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs) Handles mnuSaveAs.Click
     If sfd1.ShowDialog() = DialogResult.OK Then
       selectedFile = sfd1.FileName
-      ofd1.FileName = selectedFile
       SaveGame(selectedFile)
     End If
   End Sub
@@ -372,7 +371,9 @@ Public Class frmEvo
                   "Error saving", MessageBoxIcon.Exclamation, Nothing) : Exit Sub
     End Try
     btnSave.Enabled = False
-    ' Reloads and refreshes the lists so they show the bytes that were actually saved.
+    ' Reloads and refreshes the lists so they show the bytes that were actually saved. After Save as,
+    ' the saved file is the open ROM from here on.
+    ofd1.FileName = fileName
     GetROMContents(ofd1) 'get contents of the new saved file
     lstPk_SelectedIndexChanged(lstPk, New EventArgs())
   End Sub

@@ -17,13 +17,10 @@ Module modGSC
   Public crystal As Boolean
 
   ''' <summary>
-  ''' Reads the file named by ofd into romBytes. A file that does not exist yet (a new name given to
-  ''' Save as) leaves romBytes as it is, so the open ROM is written to it.
+  ''' Reads the file named by ofd into romBytes.
   ''' </summary>
   Sub GetROMContents(ofd As OpenFileDialog)
-    If IO.File.Exists(ofd.FileName) Then
-      romBytes = Array.ConvertAll(IO.File.ReadAllBytes(ofd.FileName), Function(b) b.ToString("X2"))
-    End If
+    romBytes = Array.ConvertAll(IO.File.ReadAllBytes(ofd.FileName), Function(b) b.ToString("X2"))
   End Sub
   Sub ShowMessage(text As String, caption As String, icon As MessageBoxIcon, control As Control)
     MessageBox.Show(text, caption, MessageBoxButtons.OK, icon)

@@ -107,10 +107,12 @@ Public Class EvolutionTests
     Assert.Equal("Stats, 20 ATK > DEF, Hitmonlee", Shown("Tyrogue", 0))
   End Sub
   <Fact>
-  Sub SaveAsWritesNewFileAndGoesOnThere()
-    Dim before As Byte() = IO.File.ReadAllBytes(rom), copy As String = IO.Path.Combine(folder, "copy.gbc")
+  Sub SaveAsWritesOverOtherFileAndGoesOnThere()
+    ' Save as writes the open ROM, not the file it replaces.
+    Dim before As Byte() = IO.File.ReadAllBytes(rom), copy As String = WriteROM("POKEMON_SLV", GoldRecords())
     Find(Of NumericUpDown)("nudLvl").Value = 20
-    Assert.Equal({"Save successful: Bulbasaur's evolution edited!"}, Answer(AddressOf MenuItem("Save as").PerformClick, copy))
+    Assert.Equal({"Save: """ & copy & """ already exists. Do you want to overwrite it?", "Save successful: Bulbasaur's evolution edited!"},
+                 Answer(AddressOf MenuItem("Save as").PerformClick, copy))
     Find(Of NumericUpDown)("nudLvl").Value = 30
     Answer(AddressOf Find(Of Button)("btnSave").PerformClick)
     Assert.Equal(before, IO.File.ReadAllBytes(rom))
