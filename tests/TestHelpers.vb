@@ -75,25 +75,26 @@ Public MustInherit Class EditorTest
     GetType(Control).GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
   End Sub
   ''' <summary>
-  ''' Runs action and answers what it shows, the last shown first: a file dialog gets fileName and
-  ''' its Open or Save button, and each message box is noted as "caption: text" and accepted.
+  ''' Runs action and answers what it shows, the topmost window at a time: a file dialog gets
+  ''' fileName and its Open or Save button, and each message box is noted as "caption: text" and
+  ''' accepted.
   ''' </summary>
   Protected Function Answer(action As Action, Optional fileName As String = Nothing) As List(Of String)
     Dim shown As New List(Of String)
     Dim tmr As New Timer With {.Interval = 50}
     AddHandler tmr.Tick, Sub()
-                           For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal).Reverse().Take(1).ToArray()
-                             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                             If text IsNot Nothing Then
-                               shown.Add(f.Text & ": " & text.GetValue(f))
-                               f.DialogResult = DialogResult.Yes
-                             Else
-                               f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Items.Contains("GBC files")).Text = fileName
-                               Dim button As Button = f.Controls.OfType(Of Button)().First(Function(b) b.Text.Equals("Open") OrElse b.Text.Equals("Save"))
-                               ' Clicked from the message loop, so that a message box it shows is answered too.
-                               button.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
-                             End If
-                           Next
+                           Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(o) o.Modal)
+                           If f Is Nothing Then Exit Sub
+                           Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                           If text IsNot Nothing Then
+                             shown.Add(f.Text & ": " & text.GetValue(f))
+                             f.DialogResult = DialogResult.Yes
+                           Else
+                             f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Items.Contains("GBC files")).Text = fileName
+                             Dim button As Button = f.Controls.OfType(Of Button)().First(Function(b) b.Text.Equals("Open") OrElse b.Text.Equals("Save"))
+                             ' Clicked from the message loop, so that a message box it shows is answered too.
+                             button.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
+                           End If
                          End Sub
     tmr.Start()
     Try
