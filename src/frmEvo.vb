@@ -119,37 +119,35 @@ Public Class frmEvo
     If fActive Then
       If lstEvo.SelectedIndex >= 0 Then
         Dim s As String() = Nothing
-        Dim eB, pB As Integer
-        eB = -1
-        pB = -1
-        ' Both indices start at -1, as GetByteIndices requires. Note that eB receives the target
-        ' position and pB receives the method position.
-        GetByteIndices(s, eB, pB)
-        cboEvoType.SelectedIndex = Integer.Parse(s(pB)) - 1
+        Dim pkIndex, evoIndex As Integer
+        pkIndex = -1
+        evoIndex = -1
+        ' Both indices start at -1, as GetByteIndices requires.
+        GetByteIndices(s, pkIndex, evoIndex)
+        cboEvoType.SelectedIndex = Integer.Parse(s(evoIndex)) - 1
         Select Case cboEvoType.SelectedIndex
           Case 0, 4
             ' In a 12-byte record the stat byte sits between the level and the target, so the
             ' level is two bytes back.
-            Dim lv As Integer = Integer.Parse(s(eB - If(s.Length.Equals(12), 2, 1)), Globalization.NumberStyles.HexNumber)
-            nudLvl.Value = Decimal.Parse(CStr(lv))
+            nudLvl.Value = Integer.Parse(s(pkIndex - If(s.Length.Equals(12), 2, 1)), Globalization.NumberStyles.HexNumber)
         End Select
         Select Case cboEvoType.SelectedIndex
           Case 1
             ' A stone is stored as an item id, which is its cboItem index + 1. The name is looked
             ' up through cboItem because cboStone is sorted.
-            cboStone.SelectedItem = cboItem.Items(Integer.Parse(s(eB - 1), Globalization.NumberStyles.HexNumber) - 1)
+            cboStone.SelectedItem = cboItem.Items(Integer.Parse(s(pkIndex - 1), Globalization.NumberStyles.HexNumber) - 1)
           Case 2
             ' FF means a trade with no held item.
-            If s(eB - 1).Equals("FF") Then
+            If s(pkIndex - 1).Equals("FF") Then
               rbNoItem.Checked = True
             Else
               rbWith.Checked = True
-              cboItem.SelectedIndex = Integer.Parse(s(eB - 1), Globalization.NumberStyles.HexNumber) - 1
+              cboItem.SelectedIndex = Integer.Parse(s(pkIndex - 1), Globalization.NumberStyles.HexNumber) - 1
             End If
           Case 3
-            cboHappy.SelectedIndex = Integer.Parse(s(eB - 1)) - 1
+            cboHappy.SelectedIndex = Integer.Parse(s(pkIndex - 1)) - 1
           Case 4
-            cboStats.SelectedIndex = Integer.Parse(s(eB - 1)) - 1
+            cboStats.SelectedIndex = Integer.Parse(s(pkIndex - 1)) - 1
         End Select
         cboPk.SelectedItem = lstEvo.SelectedItem
       End If
