@@ -241,11 +241,11 @@ Public Class frmEvo
       ' Thresholds are in descending order and only the first one exceeded applies. For example,
       ' index 100 exceeds 90, so 520 is subtracted; index 10 exceeds only -1, so 524 is
       ' subtracted.
-      Dim arrayOfIndices As Integer() = New Integer() {221, 214, 189, 90, 50, -1}
-      Dim nums As Integer() = New Integer() {508, 512, 516, 520, 522, 524}
-      For i As Integer = 0 To arrayOfIndices.Length - 1 'loop for the indices to find the correct location
-        If dexLess1 > arrayOfIndices(i) Then
-          startOffset -= nums(i) 'as offsets vary with number value for crystal
+      Dim thresholds As Integer() = New Integer() {221, 214, 189, 90, 50, -1}
+      Dim shifts As Integer() = New Integer() {508, 512, 516, 520, 522, 524}
+      For i As Integer = 0 To thresholds.Length - 1 'loop for the indices to find the correct location
+        If dexLess1 > thresholds(i) Then
+          startOffset -= shifts(i) 'as offsets vary with number value for crystal
           Exit For
         End If
       Next
@@ -306,27 +306,27 @@ Public Class frmEvo
         ' Records become space-separated text, for example "04 02 C4". For a match starting at k,
         ' the target's hex begins at k + 6.
         Dim str As String = String.Join(" ", s) 'getting the string combined
-        Dim b1 As Integer = str.IndexOf("04 02") 'b1 stands for byte 1
-        Dim b2 As Integer = str.IndexOf("04 03") 'b2 stands for byte 2
-        Dim br As Integer = str.IndexOf("04 01") 'br stands for both lines
+        Dim dayIndex As Integer = str.IndexOf("04 02")
+        Dim nightIndex As Integer = str.IndexOf("04 03")
+        Dim anyIndex As Integer = str.IndexOf("04 01")
         ' The edited record starts at evoIndex * 3 in str and is skipped.
-        If br.Equals(evoIndex * 3) Then br = str.IndexOf("04 01", br + 1)
+        If anyIndex.Equals(evoIndex * 3) Then anyIndex = str.IndexOf("04 01", anyIndex + 1)
         ' A happiness record set to Any (01) cannot coexist with one set to day (02) or night
         ' (03).
-        If b1 >= 0 OrElse b2 >= 0 Then
+        If dayIndex >= 0 OrElse nightIndex >= 0 Then
           If cboEvoType.SelectedIndex.Equals(3) AndAlso cboHappy.SelectedIndex.Equals(0) Then
-            Dim s2 As String = lstPk.Items(Integer.Parse(str.Substring(If(b1 >= 0, b1, b2) + 6, 2), Globalization.NumberStyles.HexNumber) - 1).ToString()
+            Dim s2 As String = lstPk.Items(Integer.Parse(str.Substring(If(dayIndex >= 0, dayIndex, nightIndex) + 6, 2), Globalization.NumberStyles.HexNumber) - 1).ToString()
             Dim msg As String = "by happiness anytime meaning no other Pokémon can evolve through happiness anytime!"
-            msg = msg.Replace("anytime", If(b1 >= 0, "daytime", "nighttime"))
+            msg = msg.Replace("anytime", If(dayIndex >= 0, "daytime", "nighttime"))
             ShowMessage(String.Join(" ", {lstPk.SelectedItem.ToString(), "already evolves into", s2, msg}), "Error",
                         MessageBoxIcon.Exclamation, cboEvoType) : Exit Sub
           End If
         End If
         ' An existing happiness Any record blocks every other happiness record.
-        If br >= 0 Then
+        If anyIndex >= 0 Then
           Select Case cboEvoType.SelectedIndex
             Case 3
-              Dim s2 As String = lstPk.Items(Integer.Parse(str.Substring(br + 6, 2), Globalization.NumberStyles.HexNumber) - 1).ToString()
+              Dim s2 As String = lstPk.Items(Integer.Parse(str.Substring(anyIndex + 6, 2), Globalization.NumberStyles.HexNumber) - 1).ToString()
               ShowMessage(String.Join(" ", {lstPk.SelectedItem.ToString(), "already evolves into", s2,
                           "by happiness anytime meaning no other Pokémon can evolve through happiness!"}), "Error",
                           MessageBoxIcon.Exclamation, cboEvoType) : Exit Sub
@@ -347,8 +347,8 @@ Public Class frmEvo
     End If
     ' Record start = offset + slot × record size. For example, the second slot of a 3-byte species
     ' begins at offset + 3.
-    Dim cB As Integer = GetStartOffset(lstPk.SelectedIndex), evoStart As Integer =
-                        cB + (lstEvo.SelectedIndex * If(lstPk.SelectedIndex.Equals(235), 4, 3))
+    Dim startOffset As Integer = GetStartOffset(lstPk.SelectedIndex), evoStart As Integer =
+                        startOffset + (lstEvo.SelectedIndex * If(lstPk.SelectedIndex.Equals(235), 4, 3))
     romBytes(evoStart) = s(evoIndex) 'set the method
     If lstPk.SelectedIndex.Equals(235) Then romBytes(evoStart + 1) = s(evoIndex + 1) 'if Tyrogue
     romBytes(evoStart + If(lstPk.SelectedIndex.Equals(235), 2, 1)) = s(pkIndex - 1) 'set param
